@@ -42,29 +42,19 @@ Namespace Global.System.Data.SqlClient
 
     Public Class SqlDataAdapter
         Friend ReadOnly Inner As SqliteDataAdapter
-        Private insert As SqlCommand
-        Private change As SqlCommand
 
         Public Sub New(ByVal selectCommandText As String, ByVal connection As SqlConnection)
             Inner = New SqliteDataAdapter(selectCommandText, connection.Inner)
         End Sub
 
-        Public Property InsertCommand As SqlCommand
-            Get
-                Return insert
-            End Get
+        Public WriteOnly Property InsertCommand As SqlCommand
             Set(ByVal value As SqlCommand)
-                insert = value
                 Inner.InsertCommand = value.Inner
             End Set
         End Property
 
-        Public Property UpdateCommand As SqlCommand
-            Get
-                Return change
-            End Get
+        Public WriteOnly Property UpdateCommand As SqlCommand
             Set(ByVal value As SqlCommand)
-                change = value
                 Inner.UpdateCommand = value.Inner
             End Set
         End Property
