@@ -11,7 +11,12 @@ Public Class Form1
         Dim counter As Double = 0
         Dim x As Double = 1
 
-        ' CDbl throws on non-numeric text. A count of zero or less skips the loop and yields 0.
+        ' Text that is not a number is reported and nothing is calculated. A count of zero or less
+        ' skips the loop and yields 0.
+        If Not IsNumeric(txtBox.Text) Then
+            MessageBox.Show("Please enter a number of iterations.", "Calculate Pi")
+            Exit Sub
+        End If
         Dim maxIteration As Double = CDbl(txtBox.Text)
         For i As Double = 1 To maxIteration
             ' Each pass adds two terms of the series 4/1 - 4/3 + 4/5 - 4/7 ..., so x steps by 4.

@@ -5,7 +5,7 @@ Module Tests
     Function Main() As Integer
         Dim failed As Integer = 0
         Dim all As Action() = {AddressOf StartListsSavedResults, AddressOf CalculateShowsAndSavesResult,
-                               AddressOf PickShowsResult, AddressOf ZeroCountSavesZero, AddressOf TextCountThrowsAndSavesNothing}
+                               AddressOf PickShowsResult, AddressOf ZeroCountSavesZero, AddressOf TextCountIsReportedAndSavesNothing}
         For Each test As Action In all
             Try
                 File.Delete(Db)
@@ -76,8 +76,20 @@ Module Tests
         Assert.Equal(0.0, CDbl(rows.Rows(0)("Value")))
     End Sub
 
-    Sub TextCountThrowsAndSavesNothing()
-        Assert.Throws(Of InvalidCastException)(Sub() Calculate("three"))
+    Sub TextCountIsReportedAndSavesNothing()
+        ' Closes the message box that Calculate shows, and keeps its caption.
+        Dim shown As New List(Of String)
+        Dim closer As New System.Windows.Forms.Timer With {.Interval = 100}
+        AddHandler closer.Tick, Sub()
+                                    For Each open As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                        If Not TypeOf open Is Form1 Then shown.Add(open.Text) : open.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        Dim form As Form1 = Calculate("three")
+        closer.Stop()
+        Assert.Equal({"Calculate Pi"}, shown)
+        Assert.Equal(0, CType(form.Controls("lbxPi"), ListBox).Items.Count)
         Assert.Equal(0, Run("SELECT * FROM Pi").Rows.Count)
     End Sub
 End Module
