@@ -37,22 +37,25 @@ Public Class Form1
         objSelectedPi = objPi
 
         Dim conPi As SqlConnection = ConnectToDb()
-        Dim adapPi_ As New SqlDataAdapter("SELECT * FROM [Pi]", conPi)
-        Dim builder As New SqlCommandBuilder(adapPi_)
-        adapPi_.InsertCommand = builder.GetInsertCommand()
-        adapPi_.UpdateCommand = builder.GetUpdateCommand()
+        Try
+            Dim adapPi_ As New SqlDataAdapter("SELECT * FROM [Pi]", conPi)
+            Dim builder As New SqlCommandBuilder(adapPi_)
+            adapPi_.InsertCommand = builder.GetInsertCommand()
+            adapPi_.UpdateCommand = builder.GetUpdateCommand()
 
-        ' The table name includes the brackets and must match the name Fill used in Form1_Load.
-        Dim dtbPi As DataTable = dsPi.Tables("[Pi]")
-        Dim rowPi As DataRow = dtbPi.NewRow
-        PopulateRow(rowPi)
-        dtbPi.Rows.Add(rowPi)
-        objPi.Id = CInt(rowPi("Id"))
+            ' The table name includes the brackets and must match the name Fill used in Form1_Load.
+            Dim dtbPi As DataTable = dsPi.Tables("[Pi]")
+            Dim rowPi As DataRow = dtbPi.NewRow
+            PopulateRow(rowPi)
+            dtbPi.Rows.Add(rowPi)
+            objPi.Id = CInt(rowPi("Id"))
 
-        adapPi_.Update(dsPi, "[Pi]")
+            adapPi_.Update(dsPi, "[Pi]")
 
-        conPi.Close()
-        conPi.Dispose()
+        Finally
+            conPi.Close()
+            conPi.Dispose()
+        End Try
     End Sub
 
     Private Sub Output()
@@ -70,29 +73,32 @@ Public Class Form1
         lbxPi.DisplayMember = "length"
 
         Dim conCustomer As SqlConnection = ConnectToDb()
-        Dim adapPi_ As New SqlDataAdapter("SELECT * FROM [Pi]", conCustomer)
-        adapPi_.FillSchema(dsPi, SchemaType.Source, "[Pi]")
-        adapPi_.Fill(dsPi, "[Pi]")
+        Try
+            Dim adapPi_ As New SqlDataAdapter("SELECT * FROM [Pi]", conCustomer)
+            adapPi_.FillSchema(dsPi, SchemaType.Source, "[Pi]")
+            adapPi_.Fill(dsPi, "[Pi]")
 
-        Dim dtbPi As DataTable = dsPi.Tables("[Pi]")
+            Dim dtbPi As DataTable = dsPi.Tables("[Pi]")
 
-        Dim cmdSelect As New SqlCommand("SELECT * FROM [Pi]", conCustomer)
+            Dim cmdSelect As New SqlCommand("SELECT * FROM [Pi]", conCustomer)
 
-        For Each rowPi As DataRow In dtbPi.Rows
-            Dim objPi As New Pi
-            objPi.Length = CInt(rowPi("Length"))
-            objPi.Value = CDbl(rowPi("Value"))
-            lstPi.Add(objPi)
-        Next
+            For Each rowPi As DataRow In dtbPi.Rows
+                Dim objPi As New Pi
+                objPi.Length = CInt(rowPi("Length"))
+                objPi.Value = CDbl(rowPi("Value"))
+                lstPi.Add(objPi)
+            Next
 
-        ' With a non-empty list the first item is selected. An empty list gives Nothing, which
-        ' Output shows as blank labels.
-        objSelectedPi = lbxPi.SelectedItem
+            ' With a non-empty list the first item is selected. An empty list gives Nothing, which
+            ' Output shows as blank labels.
+            objSelectedPi = lbxPi.SelectedItem
 
-        Output()
+            Output()
 
-        conCustomer.Close()
-        conCustomer.Dispose()
+        Finally
+            conCustomer.Close()
+            conCustomer.Dispose()
+        End Try
     End Sub
     Private Function ConnectToDb() As SqlConnection
         Dim tempPath As String = Application.StartupPath
