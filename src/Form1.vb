@@ -72,15 +72,15 @@ Public Class Form1
         lbxPi.DataSource = lstPi
         lbxPi.DisplayMember = "length"
 
-        Dim conCustomer As SqlConnection = ConnectToDb()
+        Dim conPi As SqlConnection = ConnectToDb()
         Try
-            Dim adapPi_ As New SqlDataAdapter("SELECT * FROM [Pi]", conCustomer)
+            Dim adapPi_ As New SqlDataAdapter("SELECT * FROM [Pi]", conPi)
             adapPi_.FillSchema(dsPi, SchemaType.Source, "[Pi]")
             adapPi_.Fill(dsPi, "[Pi]")
 
             Dim dtbPi As DataTable = dsPi.Tables("[Pi]")
 
-            Dim cmdSelect As New SqlCommand("SELECT * FROM [Pi]", conCustomer)
+            Dim cmdSelect As New SqlCommand("SELECT * FROM [Pi]", conPi)
 
             For Each rowPi As DataRow In dtbPi.Rows
                 Dim objPi As New Pi
@@ -96,8 +96,8 @@ Public Class Form1
             Output()
 
         Finally
-            conCustomer.Close()
-            conCustomer.Dispose()
+            conPi.Close()
+            conPi.Dispose()
         End Try
     End Sub
     Private Function ConnectToDb() As SqlConnection
@@ -107,9 +107,9 @@ Public Class Form1
         ' from there. A shorter path throws.
         tempPath = tempPath.Substring(0, tempLen - 9)
         Dim strConnection As String = "Server=(LocalDB)\MSSQLLocalDB;Integrated Security=true;" & "AttachDbFileName=" & tempPath & "Pi.mdf"
-        Dim conCustomer As New SqlConnection(strConnection)
-        conCustomer.Open()
-        Return conCustomer
+        Dim conPi As New SqlConnection(strConnection)
+        conPi.Open()
+        Return conPi
     End Function
 
     Private Sub lbxPi_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lbxPi.SelectedIndexChanged
