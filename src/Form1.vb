@@ -38,10 +38,10 @@ Public Class Form1
 
         Dim conPi As SqlConnection = ConnectToDb()
         Try
-            Dim adapPi_ As New SqlDataAdapter("SELECT * FROM [Pi]", conPi)
-            Dim builder As New SqlCommandBuilder(adapPi_)
-            adapPi_.InsertCommand = builder.GetInsertCommand()
-            adapPi_.UpdateCommand = builder.GetUpdateCommand()
+            Dim adapPi As New SqlDataAdapter("SELECT * FROM [Pi]", conPi)
+            Dim builder As New SqlCommandBuilder(adapPi)
+            adapPi.InsertCommand = builder.GetInsertCommand()
+            adapPi.UpdateCommand = builder.GetUpdateCommand()
 
             ' The table name includes the brackets and must match the name Fill used in Form1_Load.
             Dim dtbPi As DataTable = dsPi.Tables("[Pi]")
@@ -50,7 +50,7 @@ Public Class Form1
             dtbPi.Rows.Add(rowPi)
             objPi.Id = CInt(rowPi("Id"))
 
-            adapPi_.Update(dsPi, "[Pi]")
+            adapPi.Update(dsPi, "[Pi]")
 
         Finally
             conPi.Close()
@@ -74,9 +74,9 @@ Public Class Form1
 
         Dim conPi As SqlConnection = ConnectToDb()
         Try
-            Dim adapPi_ As New SqlDataAdapter("SELECT * FROM [Pi]", conPi)
-            adapPi_.FillSchema(dsPi, SchemaType.Source, "[Pi]")
-            adapPi_.Fill(dsPi, "[Pi]")
+            Dim adapPi As New SqlDataAdapter("SELECT * FROM [Pi]", conPi)
+            adapPi.FillSchema(dsPi, SchemaType.Source, "[Pi]")
+            adapPi.Fill(dsPi, "[Pi]")
 
             Dim dtbPi As DataTable = dsPi.Tables("[Pi]")
 
