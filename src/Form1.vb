@@ -80,8 +80,6 @@ Public Class Form1
 
             Dim dtbPi As DataTable = dsPi.Tables("[Pi]")
 
-            Dim cmdSelect As New SqlCommand("SELECT * FROM [Pi]", conPi)
-
             For Each rowPi As DataRow In dtbPi.Rows
                 Dim objPi As New Pi
                 objPi.Length = CInt(rowPi("Length"))

@@ -31,10 +31,6 @@ Namespace Global.System.Data.SqlClient
     Public Class SqlCommand
         Friend ReadOnly Inner As SqliteCommand
 
-        Public Sub New(ByVal commandText As String, ByVal connection As SqlConnection)
-            Inner = New SqliteCommand(commandText, connection.Inner)
-        End Sub
-
         Friend Sub New(ByVal command As SqliteCommand)
             Inner = command
         End Sub
