@@ -100,10 +100,9 @@ Public Class Form1
     End Sub
     Private Function ConnectToDb() As SqlConnection
         Dim tempPath As String = Application.StartupPath
-        Dim tempLen As Integer = tempPath.Length
         ' Drops the last 9 characters, so "C:\App\bin\Debug" gives "C:\App\" and the file is taken
         ' from there. A shorter path throws.
-        tempPath = tempPath.Substring(0, tempLen - 9)
+        tempPath = tempPath.Substring(0, tempPath.Length - 9)
         Dim strConnection As String = "Server=(LocalDB)\MSSQLLocalDB;Integrated Security=true;" & "AttachDbFileName=" & tempPath & "Pi.mdf"
         Dim conPi As New SqlConnection(strConnection)
         conPi.Open()
